@@ -123,70 +123,70 @@ namespace ZentaTix
     /// so the event wrapper can forward the call unchanged; a signature change must be made in both
     /// places.
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_ClickEventHandler();
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_ContextMenuClickEventHandler([In] int lngMenuId, [In] int lngLongitude, [In] int lngLatitude);
 
-    [TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_CustomObjMouseClickEventHandler([In] int nCustomID);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_CustomObjMouseHitEventHandler([In] int nCustomID);
 
-    [TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_CustomObjOutClickEventHandler();
 
     /// <summary>
     /// Handlers must keep ref on KeyCode, otherwise a changed key value would not flow back to the
     /// control.
     /// </summary>
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_KeyDownEventHandler(ref short KeyCode, [In] short Shift);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_KeyPressEventHandler(ref short KeyAscii);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_KeyUpEventHandler(ref short KeyCode, [In] short Shift);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MapLButtonDblClkEventHandler([In] short Flags, [In] int Longitude, [In] int Latitude);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MapLButtonDownEventHandler([In] short Flags, [In] int Longitude, [In] int Latitude);
 
-    [TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MapLButtonUpEventHandler([In] short Flags, [In] int Longitude, [In] int Latitude);
 
-    [TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MapMouseMoveEventHandler([In] short Flags, [In] int Longitude, [In] int Latitude);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MapMouseMoveExEventHandler([In] short Flags, [In] int Longitude, [In] int Latitude, [In] int CustomID);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MapMoveEventHandler([In] int Longitude, [In] int Latitude);
 
-    [TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MapTypeChangeEventHandler([In] short nMapType);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MapUpdateEventHandler();
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MapZoomRateChangeEventHandler([In] short nZoomRate);
 
-    [TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MouseDownEventHandler([In] short Button, [In] short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS"), In] int x, [In, ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MouseMoveEventHandler([In] short Button, [In] short Shift, [In, ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [In, ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 
-    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_MouseUpEventHandler([In] short Button, [In] short Shift, [In, ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [In, ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 
-    [TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DMapXEvents_ReadyStateChangeEventHandler();
 }
