@@ -19,6 +19,103 @@ namespace ZentaTix
   public class MapXClass : _DMapX, MapX, _DMapXEvents_Event
   {
     
+    [DispId(1)]
+    public virtual  extern short ZoomRate
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(2)]
+    public virtual  extern int XCenter
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(3)]
+    public virtual  extern int YCenter
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(4)]
+    public virtual  extern short MapKind
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(5)]
+    public virtual  extern bool CenterMarker
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(6)]
+    public virtual  extern short ToolType
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(7)]
+    public virtual  extern bool FixFont
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(8)]
+    public virtual  extern bool ThinLine
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(-515)]
+    public virtual  extern int hWnd
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(-514)]
+    public virtual  extern bool Enabled
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      set;
+    }
+    
+    [DispId(-525)]
+    public virtual  extern int ReadyState
+    {
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+    }
+    
     /// <summary>
     /// PreserveSig keeps the native return value as the method result instead of turning a failed
     /// HRESULT into an exception, so callers must check the returned int or bool themselves.
@@ -687,5 +784,27 @@ namespace ZentaTix
     [PreserveSig()]
     [MethodImpl(MethodImplOptions.InternalCall)]
     public virtual  extern void AboutBox();
+
+    public virtual  extern event _DMapXEvents_MapLButtonDownEventHandler MapLButtonDown;
+    public virtual  extern event _DMapXEvents_MapLButtonUpEventHandler MapLButtonUp;
+    public virtual  extern event _DMapXEvents_MapMouseMoveEventHandler MapMouseMove;
+    public virtual  extern event _DMapXEvents_MapLButtonDblClkEventHandler MapLButtonDblClk;
+    public virtual  extern event _DMapXEvents_MapTypeChangeEventHandler MapTypeChange;
+    public virtual  extern event _DMapXEvents_MapZoomRateChangeEventHandler MapZoomRateChange;
+    public virtual  extern event _DMapXEvents_CustomObjMouseHitEventHandler CustomObjMouseHit;
+    public virtual  extern event _DMapXEvents_CustomObjMouseClickEventHandler CustomObjMouseClick;
+    public virtual  extern event _DMapXEvents_MapMoveEventHandler MapMove;
+    public virtual  extern event _DMapXEvents_CustomObjOutClickEventHandler CustomObjOutClick;
+    public virtual  extern event _DMapXEvents_MapUpdateEventHandler MapUpdate;
+    public virtual  extern event _DMapXEvents_ReadyStateChangeEventHandler ReadyStateChange;
+    public virtual  extern event _DMapXEvents_KeyPressEventHandler KeyPress;
+    public virtual  extern event _DMapXEvents_KeyDownEventHandler KeyDown;
+    public virtual  extern event _DMapXEvents_KeyUpEventHandler KeyUp;
+    public virtual  extern event _DMapXEvents_MouseDownEventHandler MouseDown;
+    public virtual  extern event _DMapXEvents_MouseMoveEventHandler MouseMove;
+    public virtual  extern event _DMapXEvents_MouseUpEventHandler MouseUp;
+    public virtual  extern event _DMapXEvents_ClickEventHandler Click;
+    public virtual  extern event _DMapXEvents_ContextMenuClickEventHandler ContextMenuClick;
+    public virtual  extern event _DMapXEvents_MapMouseMoveExEventHandler MapMouseMoveEx;
   }
 }

@@ -12,6 +12,39 @@ namespace ZentaTix {
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DMapX {
         
+        [System.Runtime.InteropServices.DispIdAttribute(1)]
+        short ZoomRate { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(2)]
+        int XCenter { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(3)]
+        int YCenter { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(4)]
+        short MapKind { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(5)]
+        bool CenterMarker { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(6)]
+        short ToolType { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(7)]
+        bool FixFont { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(8)]
+        bool ThinLine { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(-515)]
+        int hWnd { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(-514)]
+        bool Enabled { get; set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(-525)]
+        int ReadyState { get; }
+        
         /// <summary>
         /// Flag 64 on a member is the type library's hidden flag. It keeps the member out of object
         /// browsers but does not block calls. PreserveSig hands the raw return value back to the
