@@ -280,6 +280,75 @@ namespace AxZentaTix
 
 
     /// <summary>
+    /// TEventProvider:_DMapXEvents_MouseUpEvent
+    /// </summary>
+    public class _DMapXEvents_MouseUpEvent
+    {
+        /// <summary>
+        /// x and y are pixel positions within the control, stored as received.
+        /// </summary>
+        public _DMapXEvents_MouseUpEvent(System.Int16 button, System.Int16 shift, System.Int32 x, System.Int32 y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+    }
+
+
+    /// <summary>
+    /// TEventProvider:_DMapXEvents_MouseMoveEvent
+    /// </summary>
+    public class _DMapXEvents_MouseMoveEvent
+    {
+        /// <summary>
+        /// x and y are pixel positions within the control, stored as received.
+        /// </summary>
+        public _DMapXEvents_MouseMoveEvent(System.Int16 button, System.Int16 shift, System.Int32 x, System.Int32 y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+    }
+
+
+    /// <summary>
+    /// TEventProvider:_DMapXEvents_MouseDownEvent
+    /// </summary>
+    public class _DMapXEvents_MouseDownEvent
+    {
+        /// <summary>
+        /// x and y are pixel positions within the control, stored as received.
+        /// </summary>
+        public _DMapXEvents_MouseDownEvent(System.Int16 button, System.Int16 shift, System.Int32 x, System.Int32 y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+    }
+
+
+    /// <summary>
     /// MulticasterClass:AxMapX
     /// </summary>
     public class AxMapXEventMulticaster : ZentaTix._DMapXEvents
