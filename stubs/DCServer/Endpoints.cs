@@ -223,28 +223,23 @@ namespace DCServer
             }
         }
 
-        public int CalcArea(Svc.Environ Environ, Svc.CAParam CAParam, ref Svc.Pnt[] Pnts, ref Svc.NWInfo NWInfo)
+        /// <summary>levels rings around the start at evenly divided radii, inner first.</summary>
+        static int Rings(Svc.CAParam param, int levels, ref Svc.Pnt[] pnts, ref Svc.NWInfo nwInfo)
         {
-            int result = ReadStart(CAParam?.StartGeoPnt, out Point start);
+            int result = ReadStart(param?.StartGeoPnt, out Point start);
             if (result != Ok)
                 return result;
-            Pnts = Ring(start, Radius(CAParam)).ToArray();
-            NWInfo = FirstNetwork();
+            pnts = Enumerable.Range(1, Math.Max(levels, 0))
+                .SelectMany(level => Ring(start, Radius(param) * level / levels)).ToArray();
+            nwInfo = FirstNetwork();
             return Ok;
         }
 
-        /// <summary>PolygonLevel rings at evenly divided radii, inner first.</summary>
-        public int CalcDivideArea(Svc.Environ Environ, Svc.CAParam CAParam, ref Svc.Pnt[] DividePolygon, ref Svc.NWInfo NWInfo)
-        {
-            int result = ReadStart(CAParam?.StartGeoPnt, out Point start);
-            if (result != Ok)
-                return result;
-            int levels = CAParam.PolygonLevel;
-            DividePolygon = Enumerable.Range(1, Math.Max(levels, 0))
-                .SelectMany(level => Ring(start, Radius(CAParam) * level / levels)).ToArray();
-            NWInfo = FirstNetwork();
-            return Ok;
-        }
+        public int CalcArea(Svc.Environ Environ, Svc.CAParam CAParam, ref Svc.Pnt[] Pnts, ref Svc.NWInfo NWInfo) =>
+            Rings(CAParam, 1, ref Pnts, ref NWInfo);
+
+        public int CalcDivideArea(Svc.Environ Environ, Svc.CAParam CAParam, ref Svc.Pnt[] DividePolygon, ref Svc.NWInfo NWInfo) =>
+            Rings(CAParam, CAParam?.PolygonLevel ?? 0, ref DividePolygon, ref NWInfo);
 
         public int CalcOneWay(Svc.Environ Environ, Svc.COWParam COWParam, ref Svc.GeoLoc[] GeoLocs, ref Svc.NWInfo NWInfo)
         {
