@@ -137,8 +137,7 @@ namespace ZentaTix
 
         /// <summary>
         /// Unadvises every remaining sink helper, releases the connection point and leaves the
-        /// provider as it was before the first add. It may run as cleanup from the garbage
-        /// collector's side too, so no exception gets out.
+        /// provider as it was before the first add. Being cleanup, it lets no exception out.
         /// </summary>
         public void Finalize()
         {
