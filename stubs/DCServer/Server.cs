@@ -88,6 +88,9 @@ namespace DCServer
             var response = context.Response;
             using (response)
             {
+                // One request a connection: Mono's listener may drop a kept-alive connection
+                // just as the client sends its next request on it.
+                response.KeepAlive = false;
                 object endpoint = context.Request.Url.AbsolutePath == ServicePath ? service
                     : context.Request.Url.AbsolutePath == AdminPath ? (object)admin : null;
                 if (endpoint == null || context.Request.HttpMethod != "POST")

@@ -95,7 +95,7 @@ public class AxMapXEventMulticasterTests
         object sender = null;
         _DMapXEvents_MapLButtonDownEvent args = null;
         map.MapLButtonDown += (s, e) => { sender = s; args = e; };
-        map.MapLButtonUp += (s, e) => Assert.True(false, "wrong event");
+        map.MapLButtonUp += (s, e) => Assert.Fail("wrong event");
 
         control.MapLButtonDown(1, 139767000, 35681000);
 
