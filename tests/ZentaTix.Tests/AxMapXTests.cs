@@ -47,8 +47,7 @@ public class AxMapXTests
     static void AssertNamesItself(System.Reflection.MethodInfo member, object[] args, string name, AxHost.ActiveXInvokeKind kind)
     {
         var e = Assert.Throws<System.Reflection.TargetInvocationException>(() => member.Invoke(new AxMapX(), args));
-        var inner = Assert.IsType<AxHost.InvalidActiveXStateException>(e.InnerException);
-        Assert.Equal(new AxHost.InvalidActiveXStateException(name, kind).ToString(), inner.ToString());
+        AssertNotAttached(() => throw e.InnerException, name, kind);
     }
 
     static object DefaultOf(Type type)
