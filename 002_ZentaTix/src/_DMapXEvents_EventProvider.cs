@@ -112,7 +112,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 // localSize is read before the loop. It stays valid because the loop breaks right
                 // after RemoveAt, so the shifted indexes are never read.
                 for (int index = 0; index < localSize; index++)
@@ -180,7 +180,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -236,7 +236,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -291,7 +291,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -346,7 +346,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -402,7 +402,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -457,7 +457,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -512,7 +512,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -567,7 +567,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -622,7 +622,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -677,7 +677,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -732,7 +732,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -788,7 +788,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -843,7 +843,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -897,7 +897,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -952,7 +952,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -1006,7 +1006,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -1060,7 +1060,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -1115,7 +1115,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -1169,7 +1169,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];
@@ -1224,7 +1224,7 @@ namespace ZentaTix
             lock(this)
             {
                 // put things in local variables for MT safety
-                int localSize = m_aEventSinkHelpers.Count;
+                int localSize = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int index = 0; index < localSize; index++)
                 {
                     _DMapXEvents_SinkHelper helper = (_DMapXEvents_SinkHelper)m_aEventSinkHelpers[index];

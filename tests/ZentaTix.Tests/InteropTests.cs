@@ -69,6 +69,7 @@ public class EventProviderTests
     {
         int clicks = 0, updates = 0;
         _DMapXEvents_ClickEventHandler click = () => clicks++;
+        events.Click -= click;
         events.Click += click;
         events.Click += click;
         events.MapUpdate += () => updates++;
