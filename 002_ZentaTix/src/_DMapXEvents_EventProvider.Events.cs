@@ -136,10 +136,18 @@ namespace ZentaTix
         #endregion
 
         /// <summary>
+        /// The finalizer: the garbage collector runs the cleanup unless Dispose has already run it.
+        /// </summary>
+        ~_DMapXEvents_EventProvider()
+        {
+            Cleanup();
+        }
+
+        /// <summary>
         /// Unadvises every remaining sink helper, releases the connection point and leaves the
         /// provider as it was before the first add. Being cleanup, it lets no exception out.
         /// </summary>
-        public void Finalize()
+        private void Cleanup()
         {
             lock(this)
             {

@@ -14,7 +14,7 @@ namespace ZentaTix
         /// </summary>
         public void Dispose()
         {
-            this.Finalize();
+            this.Cleanup();
             // The cleanup has already run, so this stops the garbage collector from running the
             // finalizer a second time.
             GC.SuppressFinalize(this);

@@ -105,4 +105,21 @@ public class EventProviderTests
         control.Raise(sink => sink.MapLButtonDown(0, 1, 2));
         Assert.Equal(1, hits);
     }
+
+    [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
+    void SubscribeThroughAProviderNoOneKeeps()
+    {
+        var attribute = (ComEventInterfaceAttribute)Attribute.GetCustomAttribute(typeof(_DMapXEvents_Event), typeof(ComEventInterfaceAttribute));
+        ((_DMapXEvents_Event)Activator.CreateInstance(attribute.EventProvider, control)).Click += () => { };
+    }
+
+    [Fact]
+    public void TheGarbageCollectorUnadvisesAProviderThatWasNeverDisposed()
+    {
+        SubscribeThroughAProviderNoOneKeeps();
+        Assert.Single(control.Cookies);
+        GC.Collect();
+        GC.WaitForPendingFinalizers();
+        Assert.Empty(control.Cookies);
+    }
 }
