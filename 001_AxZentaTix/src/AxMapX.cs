@@ -593,18 +593,14 @@ namespace AxZentaTix
             return ocx.IsCustomSelected(nCustomID);
         }
 
-        /// <summary>
-        /// strData is passed by value, unlike strTitle. Any text the control writes into it does
-        /// not come back to the caller.
-        /// </summary>
-        public virtual bool GetCustomSubData(int nCustomID /* System.Int32 */, int nSubIndex /* System.Int32 */, ref short nType /* System.Int16 */, ref short nSubType /* System.Int16 */, ref string strTitle /* System.String */, string strData /* System.String */)
+        public virtual bool GetCustomSubData(int nCustomID /* System.Int32 */, int nSubIndex /* System.Int32 */, ref short nType /* System.Int16 */, ref short nSubType /* System.Int16 */, ref string strTitle /* System.String */, ref string strData /* System.String */)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetCustomSubData",
                     System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.GetCustomSubData(nCustomID, nSubIndex, ref nType, ref nSubType, ref strTitle, strData);
+            return ocx.GetCustomSubData(nCustomID, nSubIndex, ref nType, ref nSubType, ref strTitle, ref strData);
         }
 
         public virtual bool GetCustomSubPoint(int nCustomID /* System.Int32 */, int nSubIndex /* System.Int32 */, ref short nType /* System.Int16 */, ref short nSubType /* System.Int16 */, ref string strTitle /* System.String */, ref int nValue1 /* System.Int32 */, ref int nValue2 /* System.Int32 */)

@@ -617,14 +617,10 @@ namespace ZentaTix
     [MethodImpl(MethodImplOptions.InternalCall)]
     public virtual  extern bool GetCustomSubPoint(int nCustomID, int nSubIndex, ref  short nType, ref  short nSubType, [MarshalAs(UnmanagedType.BStr)] ref  string strTitle, ref  int nValue1, ref  int nValue2);
     
-    /// <summary>
-    /// Unlike the other sub-entry getters, strData is passed by value, not by ref, so any string
-    /// the native side produces is not copied back to the caller through this parameter.
-    /// </summary>
     [DispId(98)]
     [PreserveSig()]
     [MethodImpl(MethodImplOptions.InternalCall)]
-    public virtual  extern bool GetCustomSubData(int nCustomID, int nSubIndex, ref  short nType, ref  short nSubType, [MarshalAs(UnmanagedType.BStr)] ref  string strTitle, [MarshalAs(UnmanagedType.BStr)] string strData);
+    public virtual  extern bool GetCustomSubData(int nCustomID, int nSubIndex, ref  short nType, ref  short nSubType, [MarshalAs(UnmanagedType.BStr)] ref  string strTitle, [MarshalAs(UnmanagedType.BStr)] ref  string strData);
     
     [DispId(99)]
     [PreserveSig()]

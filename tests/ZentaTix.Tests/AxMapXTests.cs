@@ -34,6 +34,32 @@ public class AxMapXTests
         }
     }
 
+    // Answers the control's GetCustomSubData by writing the entry's data into strData.
+    class SubDataControl : System.Runtime.Remoting.Proxies.RealProxy
+    {
+        public SubDataControl() : base(typeof(ZentaTix._DMapX)) { }
+
+        public override System.Runtime.Remoting.Messaging.IMessage Invoke(System.Runtime.Remoting.Messaging.IMessage message)
+        {
+            var call = (System.Runtime.Remoting.Messaging.IMethodCallMessage)message;
+            var args = call.Args;
+            args[5] = "data " + args[0] + "/" + args[1];
+            return new System.Runtime.Remoting.Messaging.ReturnMessage(true, args, args.Length, call.LogicalCallContext, call);
+        }
+    }
+
+    [Fact]
+    public void GetCustomSubDataHandsBackTheDataTheControlReads()
+    {
+        var map = new AxMapX();
+        typeof(AxMapX).GetField("ocx", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance)
+            .SetValue(map, new SubDataControl().GetTransparentProxy());
+        short type = 0, subType = 0;
+        string title = null, data = null;
+        Assert.True(map.GetCustomSubData(7, 2, ref type, ref subType, ref title, ref data));
+        Assert.Equal("data 7/2", data);
+    }
+
     [Fact]
     public void EnabledFallsBackToTheBaseControl()
     {
