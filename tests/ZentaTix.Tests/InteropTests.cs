@@ -38,12 +38,16 @@ public class EventProviderTests
     readonly MapConnectionPoints control = new MapConnectionPoints();
     readonly _DMapXEvents_Event events;
 
+    static readonly ComEventInterfaceAttribute eventInterface =
+        (ComEventInterfaceAttribute)Attribute.GetCustomAttribute(typeof(_DMapXEvents_Event), typeof(ComEventInterfaceAttribute));
+
+    // As the runtime does for a subscription on the control: the provider named on the interface.
+    _DMapXEvents_Event NewProvider() => (_DMapXEvents_Event)Activator.CreateInstance(eventInterface.EventProvider, control);
+
     public EventProviderTests()
     {
-        // As the runtime does for a subscription on the control: the provider named on the interface.
-        var attribute = (ComEventInterfaceAttribute)Attribute.GetCustomAttribute(typeof(_DMapXEvents_Event), typeof(ComEventInterfaceAttribute));
-        Assert.Equal(typeof(_DMapXEvents), attribute.SourceInterface);
-        events = (_DMapXEvents_Event)Activator.CreateInstance(attribute.EventProvider, control);
+        Assert.Equal(typeof(_DMapXEvents), eventInterface.SourceInterface);
+        events = NewProvider();
     }
 
     [Fact]
@@ -109,8 +113,7 @@ public class EventProviderTests
     [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
     void SubscribeThroughAProviderNoOneKeeps()
     {
-        var attribute = (ComEventInterfaceAttribute)Attribute.GetCustomAttribute(typeof(_DMapXEvents_Event), typeof(ComEventInterfaceAttribute));
-        ((_DMapXEvents_Event)Activator.CreateInstance(attribute.EventProvider, control)).Click += () => { };
+        NewProvider().Click += () => { };
     }
 
     [Fact]
