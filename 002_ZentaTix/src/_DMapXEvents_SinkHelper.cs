@@ -42,14 +42,14 @@ namespace ZentaTix
         /// arguments unchanged; otherwise return and do nothing. An event with no handler is simply
         /// dropped, and the component receives no sign of it.
         /// </summary>
-        public void MapMouseMoveEx(short a, int b, int c, int d)
+        public void MapMouseMoveEx(short Flags, int Longitude, int Latitude, int CustomID)
         {
             // The null check matters because calling a null delegate throws
             // NullReferenceException. That exception would then escape back into the component
             // that raised the event.
             if (m_MapMouseMoveExDelegate != null)
             {
-                m_MapMouseMoveExDelegate(a, b, c, d);
+                m_MapMouseMoveExDelegate(Flags, Longitude, Latitude, CustomID);
                 return;
             }
             else
@@ -61,11 +61,11 @@ namespace ZentaTix
         /// The three integers are passed on in the same order they arrive. This class gives them no
         /// meaning.
         /// </summary>
-        public void ContextMenuClick(int a, int b, int c)
+        public void ContextMenuClick(int lngMenuId, int lngLongitude, int lngLatitude)
         {
             if (m_ContextMenuClickDelegate != null)
             {
-                m_ContextMenuClickDelegate(a, b, c);
+                m_ContextMenuClickDelegate(lngMenuId, lngLongitude, lngLatitude);
                 return;
             }
             else
@@ -77,13 +77,13 @@ namespace ZentaTix
         /// The first argument is passed by ref. Whatever the handler writes into it is what the
         /// caller sees after this method returns.
         /// </summary>
-        public void KeyUp(ref short a, short b)
+        public void KeyUp(ref short KeyCode, short Shift)
         {
             if (m_KeyUpDelegate != null)
             {
-                // Passing a on with ref keeps that link intact. If it were copied into a local
-                // first, any change made by the handler would be lost.
-                m_KeyUpDelegate(ref a, b);
+                // Passing KeyCode on with ref keeps that link intact. If it were copied into a
+                // local first, any change made by the handler would be lost.
+                m_KeyUpDelegate(ref KeyCode, Shift);
                 return;
             }
             else
@@ -92,14 +92,14 @@ namespace ZentaTix
             }
         }
         /// <summary>
-        /// Works the same way as KeyUp: the handler can change a, and the new value goes back to
-        /// the caller.
+        /// Works the same way as KeyUp: the handler can change KeyCode, and the new value goes back
+        /// to the caller.
         /// </summary>
-        public void KeyDown(ref short a, short b)
+        public void KeyDown(ref short KeyCode, short Shift)
         {
             if (m_KeyDownDelegate != null)
             {
-                m_KeyDownDelegate(ref a, b);
+                m_KeyDownDelegate(ref KeyCode, Shift);
                 return;
             }
             else
@@ -135,11 +135,11 @@ namespace ZentaTix
                 return;
             }
         }
-        public void MapMove(int a, int b)
+        public void MapMove(int Longitude, int Latitude)
         {
             if (m_MapMoveDelegate != null)
             {
-                m_MapMoveDelegate(a, b);
+                m_MapMoveDelegate(Longitude, Latitude);
                 return;
             }
             else
@@ -147,11 +147,11 @@ namespace ZentaTix
                 return;
             }
         }
-        public void CustomObjMouseClick(int a)
+        public void CustomObjMouseClick(int nCustomID)
         {
             if (m_CustomObjMouseClickDelegate != null)
             {
-                m_CustomObjMouseClickDelegate(a);
+                m_CustomObjMouseClickDelegate(nCustomID);
                 return;
             }
             else
@@ -159,11 +159,11 @@ namespace ZentaTix
                 return;
             }
         }
-        public void CustomObjMouseHit(int a)
+        public void CustomObjMouseHit(int nCustomID)
         {
             if (m_CustomObjMouseHitDelegate != null)
             {
-                m_CustomObjMouseHitDelegate(a);
+                m_CustomObjMouseHitDelegate(nCustomID);
                 return;
             }
             else
@@ -174,11 +174,11 @@ namespace ZentaTix
         /// <summary>
         /// Only one short value is passed for each of the zoom and map type changes.
         /// </summary>
-        public void MapZoomRateChange(short a)
+        public void MapZoomRateChange(short nZoomRate)
         {
             if (m_MapZoomRateChangeDelegate != null)
             {
-                m_MapZoomRateChangeDelegate(a);
+                m_MapZoomRateChangeDelegate(nZoomRate);
                 return;
             }
             else
@@ -186,11 +186,11 @@ namespace ZentaTix
                 return;
             }
         }
-        public void MapTypeChange(short a)
+        public void MapTypeChange(short nMapType)
         {
             if (m_MapTypeChangeDelegate != null)
             {
-                m_MapTypeChangeDelegate(a);
+                m_MapTypeChangeDelegate(nMapType);
                 return;
             }
             else
@@ -201,11 +201,11 @@ namespace ZentaTix
         /// <summary>
         /// The left-button handlers here share the same signature: a short followed by two ints.
         /// </summary>
-        public void MapLButtonDblClk(short a, int b, int c)
+        public void MapLButtonDblClk(short Flags, int Longitude, int Latitude)
         {
             if (m_MapLButtonDblClkDelegate != null)
             {
-                m_MapLButtonDblClkDelegate(a, b, c);
+                m_MapLButtonDblClkDelegate(Flags, Longitude, Latitude);
                 return;
             }
             else
@@ -213,11 +213,11 @@ namespace ZentaTix
                 return;
             }
         }
-        public void MapMouseMove(short a, int b, int c)
+        public void MapMouseMove(short Flags, int Longitude, int Latitude)
         {
             if (m_MapMouseMoveDelegate != null)
             {
-                m_MapMouseMoveDelegate(a, b, c);
+                m_MapMouseMoveDelegate(Flags, Longitude, Latitude);
                 return;
             }
             else
@@ -225,11 +225,11 @@ namespace ZentaTix
                 return;
             }
         }
-        public void MapLButtonUp(short a, int b, int c)
+        public void MapLButtonUp(short Flags, int Longitude, int Latitude)
         {
             if (m_MapLButtonUpDelegate != null)
             {
-                m_MapLButtonUpDelegate(a, b, c);
+                m_MapLButtonUpDelegate(Flags, Longitude, Latitude);
                 return;
             }
             else
@@ -237,11 +237,11 @@ namespace ZentaTix
                 return;
             }
         }
-        public void MapLButtonDown(short a, int b, int c)
+        public void MapLButtonDown(short Flags, int Longitude, int Latitude)
         {
             if (m_MapLButtonDownDelegate != null)
             {
-                m_MapLButtonDownDelegate(a, b, c);
+                m_MapLButtonDownDelegate(Flags, Longitude, Latitude);
                 return;
             }
             else
@@ -266,11 +266,11 @@ namespace ZentaTix
         /// Map* mouse events, so the two groups need separate delegate types and cannot share a
         /// handler.
         /// </summary>
-        public void MouseUp(short a, short b, int c, int d)
+        public void MouseUp(short Button, short Shift, int x, int y)
         {
             if (m_MouseUpDelegate != null)
             {
-                m_MouseUpDelegate(a, b, c, d);
+                m_MouseUpDelegate(Button, Shift, x, y);
                 return;
             }
             else
@@ -278,11 +278,11 @@ namespace ZentaTix
                 return;
             }
         }
-        public void MouseMove(short a, short b, int c, int d)
+        public void MouseMove(short Button, short Shift, int x, int y)
         {
             if (m_MouseMoveDelegate != null)
             {
-                m_MouseMoveDelegate(a, b, c, d);
+                m_MouseMoveDelegate(Button, Shift, x, y);
                 return;
             }
             else
@@ -290,11 +290,11 @@ namespace ZentaTix
                 return;
             }
         }
-        public void MouseDown(short a, short b, int c, int d)
+        public void MouseDown(short Button, short Shift, int x, int y)
         {
             if (m_MouseDownDelegate != null)
             {
-                m_MouseDownDelegate(a, b, c, d);
+                m_MouseDownDelegate(Button, Shift, x, y);
                 return;
             }
             else
@@ -306,11 +306,11 @@ namespace ZentaTix
         /// KeyPress also passes its only argument by ref, so a handler can replace the value the
         /// caller receives.
         /// </summary>
-        public void KeyPress(ref short a)
+        public void KeyPress(ref short KeyAscii)
         {
             if (m_KeyPressDelegate != null)
             {
-                m_KeyPressDelegate(ref a);
+                m_KeyPressDelegate(ref KeyAscii);
                 return;
             }
             else
