@@ -63,11 +63,11 @@ namespace ZentaTix
             UCOMIConnectionPoint pConnectionPoint = null;
             // The 16 bytes are in the Guid(byte[]) layout. FindConnectionPoint matches the
             // interface ID exactly, so changing any byte makes the lookup fail.
-            Guid tmp0 = new System.Guid((new byte[] {0x7F,0xCF,0xE2,0xA2,0xA6,0x61,0xD3,0x11,0xAA,0xE2,0x00,0xA0,0xC9,0xB4,0x65,0xC8}));
+            Guid eventsInterfaceId = new System.Guid(new byte[] {0x7F,0xCF,0xE2,0xA2,0xA6,0x61,0xD3,0x11,0xAA,0xE2,0x00,0xA0,0xC9,0xB4,0x65,0xC8});
             // If this throws, m_ConnectionPoint stays null, so the next add runs Init again from
             // the start.
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmp0, out pConnectionPoint);
-            m_ConnectionPoint = (UCOMIConnectionPoint)pConnectionPoint;
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventsInterfaceId, out pConnectionPoint);
+            m_ConnectionPoint = pConnectionPoint;
             // A fresh list is made each time. Init only runs when m_ConnectionPoint is null, and
             // the release path nulls the old list together with it.
             m_aEventSinkHelpers = new ArrayList();
