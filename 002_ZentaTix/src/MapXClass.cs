@@ -13,7 +13,7 @@ namespace ZentaTix
   /// </summary>
   [System.Runtime.InteropServices.ComImport()]
   [System.Runtime.InteropServices.TypeLibType(((short)(38)))]
-  [System.Runtime.InteropServices.ClassInterface(((short)(0)))]
+  [System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
   [System.Runtime.InteropServices.ComSourceInterfaces("ZentaTix._DMapXEvents\0\0")]
   [System.Runtime.InteropServices.Guid("A2E2CF80-61A6-11d3-AAE2-00A0C9B465C8")]
   public class MapXClass : _DMapX, MapX, _DMapXEvents_Event
@@ -119,12 +119,12 @@ namespace ZentaTix
     /// <summary>
     /// PreserveSig keeps the native return value as the method result instead of turning a failed
     /// HRESULT into an exception, so callers must check the returned int or bool themselves.
-    /// TypeLibFunc 64 marks this member hidden in the type library, so it does not show in browsers
-    /// but still binds by DispId.
+    /// TypeLibFunc FHidden marks this member hidden in the type library, so it does not show in
+    /// browsers but still binds by DispId.
     /// </summary>
     [DispId(9)]
     [PreserveSig()]
-    [TypeLibFunc(((short)(64)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     [MethodImpl(MethodImplOptions.InternalCall)]
     public virtual  extern int OpenMap([MarshalAs(UnmanagedType.BStr)] string szFileName);
     
@@ -144,13 +144,13 @@ namespace ZentaTix
     /// </summary>
     [DispId(12)]
     [PreserveSig()]
-    [TypeLibFunc(((short)(64)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     [MethodImpl(MethodImplOptions.InternalCall)]
     public virtual  extern int GetScaleNum();
     
     [DispId(13)]
     [PreserveSig()]
-    [TypeLibFunc(((short)(64)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     [MethodImpl(MethodImplOptions.InternalCall)]
     public virtual  extern int GetScaleDenom();
     
@@ -648,19 +648,19 @@ namespace ZentaTix
     /// </summary>
     [DispId(102)]
     [PreserveSig()]
-    [TypeLibFunc(((short)(64)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     [MethodImpl(MethodImplOptions.InternalCall)]
     public virtual  extern void DrawDCMain([ComAliasName("stdole.OLE_HANDLE")] ref  int hdc, int l, int t, int r, int b);
     
     [DispId(103)]
     [PreserveSig()]
-    [TypeLibFunc(((short)(64)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     [MethodImpl(MethodImplOptions.InternalCall)]
     public virtual  extern void DrawDCEx_(ref  int hdc, int l, int t, int r, int b);
     
     [DispId(104)]
     [PreserveSig()]
-    [TypeLibFunc(((short)(64)))]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
     [MethodImpl(MethodImplOptions.InternalCall)]
     public virtual  extern void DrawDCExEx_(int hdc, int l, int t, int r, int b);
     
