@@ -1378,7 +1378,7 @@ namespace AxZentaTix
             }
             // The argument array has three entries. It must match the parameter count of the
             // interface method, or Invoke throws a parameter-count mismatch.
-            object[] temp = new object[] {
+            object[] args = new object[] {
                 bShow,
                 System.Reflection.Missing.Value,
                 System.Reflection.Missing.Value
@@ -1387,13 +1387,12 @@ namespace AxZentaTix
             // control applies its own defaults for the position. Going through reflection lets
             // those Missing placeholders reach the COM call, which a direct typed call with object
             // parameters would not do the same way.
-            System.Type type = typeof(ZentaTix._DMapX);
             // GetMethod by name finds one method only while _DMapX has a single ShowMarkerPoint.
             // If an overload is ever added, this lookup throws an ambiguous-match exception.
-            System.Reflection.MethodInfo method = type.GetMethod("ShowMarkerPoint");
+            System.Reflection.MethodInfo method = typeof(ZentaTix._DMapX).GetMethod("ShowMarkerPoint");
             // Invoke wraps any COM failure in a TargetInvocationException, so callers see a
             // different exception type here than from the three-argument overload below.
-            method.Invoke(ocx, temp);
+            method.Invoke(ocx, args);
         }
 
         public virtual void ShowMarkerPoint(int bShow /* System.Int32 */, object nPosX /* System.Object */, object nPosY /* System.Object */)
