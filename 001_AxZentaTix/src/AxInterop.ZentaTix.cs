@@ -3,7 +3,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    ///TEventProvider:_DMapXEvents_MapMouseMoveExEvent
+    /// _DMapXEvents_MapMouseMoveExEvent
     /// </summary>
     public class _DMapXEvents_MapMouseMoveExEvent
     {
@@ -35,7 +35,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_ContextMenuClickEvent
+    /// _DMapXEvents_ContextMenuClickEvent
     /// </summary>
     public class _DMapXEvents_ContextMenuClickEvent
     {
@@ -59,7 +59,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_KeyUpEvent
+    /// _DMapXEvents_KeyUpEvent
     /// </summary>
     public class _DMapXEvents_KeyUpEvent
     {
@@ -79,7 +79,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_KeyDownEvent
+    /// _DMapXEvents_KeyDownEvent
     /// </summary>
     public class _DMapXEvents_KeyDownEvent
     {
@@ -99,7 +99,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MapMoveEvent
+    /// _DMapXEvents_MapMoveEvent
     /// </summary>
     public class _DMapXEvents_MapMoveEvent
     {
@@ -121,7 +121,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    ///TEventProvider:_DMapXEvents_CustomObjMouseClickEvent
+    /// _DMapXEvents_CustomObjMouseClickEvent
     /// </summary>
     public class _DMapXEvents_CustomObjMouseClickEvent
     {
@@ -137,7 +137,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    ///  TEventProvider:_DMapXEvents_CustomObjMouseHitEvent
+    /// _DMapXEvents_CustomObjMouseHitEvent
     /// </summary>
     public class _DMapXEvents_CustomObjMouseHitEvent
     {
@@ -150,7 +150,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MapZoomRateChangeEvent
+    /// _DMapXEvents_MapZoomRateChangeEvent
     /// </summary>
     public class _DMapXEvents_MapZoomRateChangeEvent
     {
@@ -166,7 +166,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MapTypeChangeEvent
+    /// _DMapXEvents_MapTypeChangeEvent
     /// </summary>
     public class _DMapXEvents_MapTypeChangeEvent
     {
@@ -182,7 +182,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MapLButtonDblClkEvent
+    /// _DMapXEvents_MapLButtonDblClkEvent
     /// </summary>
     public class _DMapXEvents_MapLButtonDblClkEvent
     {
@@ -203,7 +203,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MapMouseMoveEvent
+    /// _DMapXEvents_MapMouseMoveEvent
     /// </summary>
     public class _DMapXEvents_MapMouseMoveEvent
     {
@@ -224,7 +224,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MapLButtonUpEvent
+    /// _DMapXEvents_MapLButtonUpEvent
     /// </summary>
     public class _DMapXEvents_MapLButtonUpEvent
     {
@@ -242,7 +242,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MapLButtonDownEvent
+    /// _DMapXEvents_MapLButtonDownEvent
     /// </summary>
     public class _DMapXEvents_MapLButtonDownEvent
     {
@@ -259,7 +259,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_KeyPressEvent
+    /// _DMapXEvents_KeyPressEvent
     /// </summary>
     public class _DMapXEvents_KeyPressEvent
     {
@@ -280,7 +280,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MouseUpEvent
+    /// _DMapXEvents_MouseUpEvent
     /// </summary>
     public class _DMapXEvents_MouseUpEvent
     {
@@ -303,7 +303,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MouseMoveEvent
+    /// _DMapXEvents_MouseMoveEvent
     /// </summary>
     public class _DMapXEvents_MouseMoveEvent
     {
@@ -326,7 +326,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// TEventProvider:_DMapXEvents_MouseDownEvent
+    /// _DMapXEvents_MouseDownEvent
     /// </summary>
     public class _DMapXEvents_MouseDownEvent
     {
@@ -349,7 +349,7 @@ namespace AxZentaTix
 
 
     /// <summary>
-    /// MulticasterClass:AxMapX
+    /// AxMapXEventMulticaster
     /// </summary>
     public class AxMapXEventMulticaster : ZentaTix._DMapXEvents
     {
